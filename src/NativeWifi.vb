@@ -70,6 +70,19 @@ Namespace NativeWifi
             Public reserved As UInteger
         End Structure
 
+        ' Reads the items of a WLAN list, itemSize bytes apart, and frees the list.
+        Friend Shared Function ReadList(Of T)(list As IntPtr, itemSize As Integer) As T()
+            Try
+                Dim result(Marshal.ReadInt32(list) - 1) As T
+                For i As Integer = 0 To result.Length - 1
+                    result(i) = Marshal.PtrToStructure(Of T)(list + ListHeaderSize + i * itemSize)
+                Next
+                Return result
+            Finally
+                WlanFreeMemory(list)
+            End Try
+        End Function
+
         Friend Shared Sub ThrowIfError(errorCode As Integer)
             If errorCode <> 0 Then
                 Throw New Win32Exception(errorCode)
@@ -96,17 +109,7 @@ Namespace NativeWifi
             Get
                 Dim list As IntPtr
                 Wlan.ThrowIfError(Wlan.WlanEnumInterfaces(clientHandle, IntPtr.Zero, list))
-                Try
-                    Dim count As Integer = Marshal.ReadInt32(list)
-                    Dim result(count - 1) As WlanInterface
-                    For i As Integer = 0 To count - 1
-                        Dim item As IntPtr = list + Wlan.ListHeaderSize + i * Wlan.InterfaceInfoSize
-                        result(i) = New WlanInterface(Me, CType(Marshal.PtrToStructure(item, GetType(Guid)), Guid))
-                    Next
-                    Return result
-                Finally
-                    Wlan.WlanFreeMemory(list)
-                End Try
+                Return Wlan.ReadList(Of Guid)(list, Wlan.InterfaceInfoSize).Select(Function(guid) New WlanInterface(Me, guid)).ToArray()
             End Get
         End Property
 
@@ -122,18 +125,7 @@ Namespace NativeWifi
             Public Function GetAvailableNetworkList(flags As UInteger) As Wlan.WlanAvailableNetwork()
                 Dim list As IntPtr
                 Wlan.ThrowIfError(Wlan.WlanGetAvailableNetworkList(client.clientHandle, interfaceGuid, flags, IntPtr.Zero, list))
-                Try
-                    Dim count As Integer = Marshal.ReadInt32(list)
-                    Dim size As Integer = Marshal.SizeOf(GetType(Wlan.WlanAvailableNetwork))
-                    Dim result(count - 1) As Wlan.WlanAvailableNetwork
-                    For i As Integer = 0 To count - 1
-                        Dim item As IntPtr = list + Wlan.ListHeaderSize + i * size
-                        result(i) = CType(Marshal.PtrToStructure(item, GetType(Wlan.WlanAvailableNetwork)), Wlan.WlanAvailableNetwork)
-                    Next
-                    Return result
-                Finally
-                    Wlan.WlanFreeMemory(list)
-                End Try
+                Return Wlan.ReadList(Of Wlan.WlanAvailableNetwork)(list, Marshal.SizeOf(GetType(Wlan.WlanAvailableNetwork)))
             End Function
         End Class
     End Class
