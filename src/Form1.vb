@@ -34,8 +34,10 @@ Public Class Form1
 
         ' Use the SendARP Windows IP Helper API to get
         ' the Media Access Control (MAC) Address for the
-        ' Remote IPAddress.
-        SendARP(CUInt(destAddress.Address), 0, pMacAddr, PhyAddrLen)
+        ' Remote IPAddress. An address it cannot resolve gives an empty string.
+        If SendARP(CUInt(destAddress.Address), 0, pMacAddr, PhyAddrLen) <> 0 Then
+            Return String.Empty
+        End If
 
         ' Convert the Byte Array to a String.
         Return BitConverter.ToString(pMacAddr, 0, PhyAddrLen)
@@ -50,14 +52,15 @@ Public Class Form1
         Label9.Text = CType(Entry.AddressList.GetValue(0), IPAddress).ToString
         For Each wlanIface As WlanClient.WlanInterface In client.Interfaces
             Dim networks As Wlan.WlanAvailableNetwork() = wlanIface.GetAvailableNetworkList(0)
-            ' Every network overwrites the same labels, so only the last one listed stays on
-            ' screen.
+            ' Only the network the interface is connected to fills the Wi-Fi labels.
             For Each network As Wlan.WlanAvailableNetwork In networks
                 ' Trimming drops the NUL padding of the SSID buffer; non-ASCII bytes decode as
                 ' "?".
-                Label8.Text = System.Text.Encoding.ASCII.GetString(network.dot11Ssid.SSID).Trim(vbNullChar)
-                Label11.Text = network.wlanSignalQuality.ToString() & "%"
-                Label13.Text = network.dot11DefaultCipherAlgorithm.ToString()
+                If (network.flags And Wlan.AvailableNetworkConnected) <> 0 Then
+                    Label8.Text = System.Text.Encoding.ASCII.GetString(network.dot11Ssid.SSID).Trim(vbNullChar)
+                    Label11.Text = network.wlanSignalQuality.ToString() & "%"
+                    Label13.Text = network.dot11DefaultCipherAlgorithm.ToString()
+                End If
                 Dim strIP As String = System.Net.Dns.GetHostByName(System.Net.Dns.GetHostName).AddressList.GetValue(0).ToString
                 Label7.Text = GetMAC(strIP)
             Next

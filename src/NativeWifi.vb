@@ -8,6 +8,8 @@ Namespace NativeWifi
         Friend Const InterfaceInfoSize As Integer = 532
         ' dwNumberOfItems and dwIndex come before the items of every WLAN list.
         Friend Const ListHeaderSize As Integer = 8
+        ' The dwFlags bit of the network that an interface is connected to.
+        Public Const AvailableNetworkConnected As UInteger = 1
 
         <DllImport("wlanapi.dll")>
         Public Shared Function WlanOpenHandle(clientVersion As UInteger, reserved As IntPtr, <Out> ByRef negotiatedVersion As UInteger, <Out> ByRef clientHandle As IntPtr) As Integer

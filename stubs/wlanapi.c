@@ -2,13 +2,15 @@
    machines lack. It reports one Wi-Fi interface whose networks it reads from the text file
    named by the environment variable WLAN_NETWORKS, one network a line: signal quality (0-100),
    cipher number (DOT11_CIPHER_ALGORITHM), then the SSID, the rest of the line (at most 32
-   bytes). With WLAN_NETWORKS unset it reports no interface. Layouts are those of wlanapi.h. */
+   bytes). A '*' at the start of a line marks the network the interface is connected to. With
+   WLAN_NETWORKS unset it reports no interface. Layouts are those of wlanapi.h. */
 #include <stdint.h>
 #include <stdio.h>
 #include <stdlib.h>
 #include <string.h>
 
 #define ERROR_FILE_NOT_FOUND 2
+#define WLAN_AVAILABLE_NETWORK_CONNECTED 1
 
 typedef struct { uint32_t number_of_items, index; } list_header;
 
@@ -69,13 +71,15 @@ uint32_t WlanGetAvailableNetworkList(void *handle, const void *interface_guid, u
     FILE *file = path ? fopen(path, "r") : NULL;
     char line[256];
     unsigned signal, cipher;
-    int ssid_start;
+    int ssid_start, connected;
     if (!file)
         return ERROR_FILE_NOT_FOUND;
     *list = calloc(1, sizeof **list);
     while (fgets(line, sizeof line, file)) {
-        if (sscanf(line, "%u %u %n", &signal, &cipher, &ssid_start) < 2)
+        connected = line[0] == '*';
+        if (sscanf(line + connected, "%u %u %n", &signal, &cipher, &ssid_start) < 2)
             continue;
+        ssid_start += connected;
         line[strcspn(line, "\r\n")] = 0;
         size_t length = strlen(line + ssid_start);
         if (length > 32)
@@ -91,6 +95,7 @@ uint32_t WlanGetAvailableNetworkList(void *handle, const void *interface_guid, u
         network->signal_quality = signal;
         network->security_enabled = cipher != 0;
         network->cipher_algorithm = cipher;
+        network->flags = connected ? WLAN_AVAILABLE_NETWORK_CONNECTED : 0;
     }
     fclose(file);
     return 0;

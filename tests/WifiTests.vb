@@ -4,14 +4,14 @@ Public Class WifiTests
     Private ReadOnly networks As String = IO.Path.GetTempFileName()
 
     <Fact>
-    Public Sub LoadShowsTheLastNetworkListedAndTheHostAddress()
-        IO.File.WriteAllText(networks, "55 4 Premier" & vbLf & "64 2 Dernier Reseau" & vbLf)
+    Public Sub LoadShowsTheConnectedNetworkAndTheHostAddress()
+        IO.File.WriteAllText(networks, "*55 4 Connecte" & vbLf & "64 2 Dernier Reseau" & vbLf)
         Environment.SetEnvironmentVariable("WLAN_NETWORKS", networks)
         Using form As New Form1()
             form.Show()
-            Assert.Equal("Dernier Reseau", form.Controls("Label8").Text)
-            Assert.Equal("64%", form.Controls("Label11").Text)
-            Assert.Equal("TKIP", form.Controls("Label13").Text)
+            Assert.Equal("Connecte", form.Controls("Label8").Text)
+            Assert.Equal("55%", form.Controls("Label11").Text)
+            Assert.Equal("CCMP", form.Controls("Label13").Text)
             Assert.Equal(Net.Dns.GetHostByName(Net.Dns.GetHostName).AddressList(0).ToString, form.Controls("Label9").Text)
         End Using
     End Sub
