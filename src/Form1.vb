@@ -1,4 +1,3 @@
-Imports System.Net
 Imports InfoReseau.NativeWifi
 Public Class Form1
     Public Declare Function SendARP Lib "iphlpapi.dll" (ByVal DestIP As UInteger, ByVal SrcIP As UInteger, ByVal pMacAddr As Byte(), ByRef PhyAddrLen As Integer) As Integer
@@ -49,7 +48,7 @@ Public Class Form1
         Entry = Net.Dns.GetHostByName(Net.Dns.GetHostName)
 
         ' GetValue(0) throws when the host has no address.
-        Label9.Text = CType(Entry.AddressList.GetValue(0), IPAddress).ToString
+        Label9.Text = Entry.AddressList.GetValue(0).ToString
         For Each wlanIface As WlanClient.WlanInterface In client.Interfaces
             Dim networks As Wlan.WlanAvailableNetwork() = wlanIface.GetAvailableNetworkList(0)
             ' Only the network the interface is connected to fills the Wi-Fi labels.
